@@ -918,6 +918,8 @@ Public Class Form1
         pnlAttack.Visible = True
         pnlControl.Visible = True
 
+        ' Drops a ship that was picked but not placed, so cancelling leaves nothing to place.
+        PlacingObject = 0
         BuyShip = False
     End Sub
 

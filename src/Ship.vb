@@ -74,7 +74,9 @@ Public Class Ship : Inherits Obj
 
         ' The 2-pixel frame sits 1 pixel inside the cell and spans widthz by heightz cells,
         ' independent of the image size.
-        gr.DrawRectangle(New Pen(Me.colour, 2), x * 30 + 1, y * 30 + 1, widthz * 30 - 1, heightz * 30 - 1)
+        Using p As New Pen(Me.colour, 2)
+            gr.DrawRectangle(p, x * 30 + 1, y * 30 + 1, widthz * 30 - 1, heightz * 30 - 1)
+        End Using
     End Sub
 
 End Class

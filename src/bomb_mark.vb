@@ -24,7 +24,9 @@ Public Class bomb_mark : Inherits Obj
                 points(i).Y = (Math.Sin(angle) * (radius / 2)) + (y * 30 + heightz * 30 / 2)
                 points(i).X = (Math.Cos(angle) * (radius / 2)) + (x * 30 + widthz * 30 / 2)
             Next
-            gr.DrawPolygon(New Pen(colour, 1), points)
+            Using p As New Pen(colour, 1)
+                gr.DrawPolygon(p, points)
+            End Using
             radius += 5
         Next ring
 

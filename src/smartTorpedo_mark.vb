@@ -27,7 +27,9 @@ Public Class smartTorpedo_mark : Inherits Obj
         Next
 
         ' Unlike the torpedo mark, this uses a 4-pixel pen and no circle.
-        gr.DrawLines(New Pen(colour, 4), points)
+        Using p As New Pen(colour, 4)
+            gr.DrawLines(p, points)
+        End Using
     End Sub
 
 End Class

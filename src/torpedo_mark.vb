@@ -29,9 +29,11 @@ Public Class torpedo_mark : Inherits Obj
             points(i).X = (x * 30 + widthz * 30 / 2)
         Next
 
-        gr.DrawLines(New Pen(colour, 1), points)
-        ' draw the circle
-        gr.DrawEllipse(New Pen(colour, 1), x * 30, y * 30, widthz * 30, heightz * 30)
+        Using p As New Pen(colour, 1)
+            gr.DrawLines(p, points)
+            ' draw the circle
+            gr.DrawEllipse(p, x * 30, y * 30, widthz * 30, heightz * 30)
+        End Using
     End Sub
 
 End Class

@@ -149,10 +149,13 @@ Public Class JobTests
             Game.Click(f.lblBuyShip)
             Assert.True(f.bDesL.Visible And f.lblCancelShip.Visible)
             Assert.False(f.pnlAttack.Visible)
+            f.bDesL.PerformClick()
             Game.Click(f.lblCancelShip)
             Assert.False(f.bDesL.Visible Or f.lblCancelShip.Visible)
             Assert.True(f.pnlAttack.Visible And f.pnlControl.Visible)
+            Game.ClickCell(f.pnlDefend, 9, 0)
             Assert.Equal(5, g.Defend.Count)
+            Assert.Equal("Gold: 200", f.lblGold.Text)
 
             Game.Click(f.lblBuyShip)
             f.bDesL.PerformClick()
