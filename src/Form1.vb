@@ -173,25 +173,25 @@ Public Class Form1
     ''' grid (-1 or 10) match no ship, so edges need no special case.
     ''' </summary>
     Function scanarea(ByVal xx As Integer, ByVal yy As Integer) As Boolean
-        Dim boxy As Boolean = False
+        Dim found As Boolean = False
         For y As Long = (yy - 1) To (yy + 1)
             For x As Long = (xx - 1) To (xx + 1)
                 For Each ObjGo In ObjCollectionAttack
-                    If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (boxy = False)) Then
+                    If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (found = False)) Then
                         If ObjGo.y = y Then
-                            If ObjGo.x = x Then boxy = True
+                            If ObjGo.x = x Then found = True
                             If ((ObjGo.x) < x) Then
-                                If (((ObjGo.x) + (ObjGo.widthz)) > x) Then boxy = True
+                                If (((ObjGo.x) + (ObjGo.widthz)) > x) Then found = True
                             End If
                         End If
                         If ObjGo.x = x Then
-                            If ObjGo.y = y Then boxy = True
+                            If ObjGo.y = y Then found = True
                             If ((ObjGo.y) < y) Then
-                                If (((ObjGo.y) + (ObjGo.heightz)) > y) Then boxy = True
+                                If (((ObjGo.y) + (ObjGo.heightz)) > y) Then found = True
                             End If
                         End If
                     End If
-                    If boxy = True Then Return True
+                    If found = True Then Return True
                 Next
             Next
         Next
@@ -329,36 +329,36 @@ Public Class Form1
     End Sub
 
     Public Function ComputerTakeHit(ByVal x As Integer, ByVal y As Integer, ByVal attack_type As Integer) As Boolean
-        Dim boxy As Boolean = False
+        Dim hit As Boolean = False
         For Each ObjGo In ObjCollectionAttack
-            If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (boxy = False)) Then
+            If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (hit = False)) Then
                 ' A ship covers its row from x to x+widthz-1 and its column from y to y+heightz-1.
                 ' One of the two sizes is always 1, so these two checks cover the whole ship.
                 ' Example: x=2, widthz=4 is hit at x=5 because 2 < 5 and 6 > 5, and missed at x=6.
                 If ObjGo.y = y Then
                     If ObjGo.x = x Then
-                        boxy = True
+                        hit = True
                     Else
                         If ((ObjGo.x) < x) Then
                             If (((ObjGo.x) + (ObjGo.widthz)) > x) Then
-                                boxy = True
+                                hit = True
                             End If
                         End If
                     End If
                 End If
                 If ObjGo.x = x Then
                     If ObjGo.y = y Then
-                        boxy = True
+                        hit = True
                     Else
                         If ((ObjGo.y) < y) Then
                             If (((ObjGo.y) + (ObjGo.heightz)) > y) Then
-                                boxy = True
+                                hit = True
                             End If
                         End If
                     End If
                 End If
             End If
-            If boxy = True Then
+            If hit = True Then
                 ObjGo.Life = ObjGo.Life - 1
                 ' A bomb sinks the ship whatever Life it had left.
                 If attack_type = 8 Then
@@ -394,38 +394,38 @@ Public Class Form1
     ''' every ship (types 1 to 5). Marks are ignored.
     ''' </summary>
     Public Function CheckComputerOverlap(ByVal x As Integer, ByVal y As Integer, ByVal wid As Integer, ByVal hei As Integer) As Boolean
-        Dim boxy As Boolean = True
-        Dim goo
+        Dim allow As Boolean = True
+        Dim other
 
-        For Each goo In ObjCollectionAttack
-            If ((goo.type > 0) And (goo.type < 6)) Then
-                Dim boxx As Boolean = False
-                Dim boxy2 As Boolean = False
+        For Each other In ObjCollectionAttack
+            If ((other.type > 0) And (other.type < 6)) Then
+                Dim clearX As Boolean = False
+                Dim clearY As Boolean = False
 
-                If goo.x < x Then
-                    If ((goo.x + goo.widthz) - 1) < x Then
-                        boxx = True
+                If other.x < x Then
+                    If ((other.x + other.widthz) - 1) < x Then
+                        clearX = True
                     End If
-                ElseIf goo.x > x Then
-                    If ((x + wid) - 1) < goo.x Then
-                        boxx = True
-                    End If
-                End If
-
-
-                If goo.y < y Then
-                    If ((goo.y + goo.heightz) - 1) < y Then
-                        boxy2 = True
-                    End If
-                ElseIf goo.y > y Then
-                    If ((y + hei) - 1) < goo.y Then
-                        boxy2 = True
+                ElseIf other.x > x Then
+                    If ((x + wid) - 1) < other.x Then
+                        clearX = True
                     End If
                 End If
 
 
-                If (boxx = False And boxy2 = False) Then
-                    boxy = False
+                If other.y < y Then
+                    If ((other.y + other.heightz) - 1) < y Then
+                        clearY = True
+                    End If
+                ElseIf other.y > y Then
+                    If ((y + hei) - 1) < other.y Then
+                        clearY = True
+                    End If
+                End If
+
+
+                If (clearX = False And clearY = False) Then
+                    allow = False
                 End If
             End If
         Next
@@ -433,10 +433,10 @@ Public Class Form1
         ' Cells run 0 to 9, so the shape must end at index 9 or lower: x=6 with wid 4 ends at 9
         ' and passes, while x=7 fails.
         If (x + wid > 10) Or (y + hei > 10) Then
-            boxy = False
+            allow = False
         End If
 
-        If boxy = True Then
+        If allow = True Then
             Return True
         Else
             Return False
@@ -448,27 +448,27 @@ Public Class Form1
         If GameInProgress = False Then Return False
 
         'Checks the coordinantes for the attacker
-        Dim boxy As Boolean = False
+        Dim hit As Boolean = False
         For Each ObjGo In ObjCollectionDefend
-            If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (boxy = False)) Then
+            If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (hit = False)) Then
                 If ObjGo.y = y Then
                     If ObjGo.x = x Then
-                        boxy = True
+                        hit = True
                     Else
                         If ((ObjGo.x) < x) Then
                             If (((ObjGo.x) + (ObjGo.widthz)) > x) Then
-                                boxy = True
+                                hit = True
                             End If
                         End If
                     End If
                 End If
                 If ObjGo.x = x Then
                     If ObjGo.y = y Then
-                        boxy = True
+                        hit = True
                     Else
                         If ((ObjGo.y) < y) Then
                             If (((ObjGo.y) + (ObjGo.heightz)) > y) Then
-                                boxy = True
+                                hit = True
                             End If
                         End If
                     End If
@@ -476,7 +476,7 @@ Public Class Form1
             End If
 
             s2 = New torpedo_mark(x, y, 1, 1, Color.White, 6)
-            If boxy = True Then
+            If hit = True Then
                 s2.color = Color.Red
 
                 ObjGo.Life = ObjGo.Life - 1
@@ -535,10 +535,10 @@ Public Class Form1
     Public Function ComputersTurn()
         Dim x As Integer
         Dim y As Integer
-        Dim boxy As Boolean = False
+        Dim hit As Boolean = False
         ' The computer always fires a plain torpedo (type 6), so each of its hits takes one Life
         ' and never sinks a whole ship at once.
-        Dim ss As Integer = 6
+        Dim attack_type As Integer = 6
         Dim random As Integer
 
         ' Int(Rnd()*difficulty_level) is 0 with chance 1/difficulty_level, so at 2 half the
@@ -550,34 +550,34 @@ Public Class Form1
             Do
                 y = Int(Rnd() * 10)
                 x = Int(Rnd() * 10)
-                boxy = False
+                hit = False
                 For Each ObjGo In ObjCollectionDefend
-                    If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (boxy = False)) Then
+                    If (((ObjGo.type > 0) And (ObjGo.type < 6)) And (hit = False)) Then
                         If ObjGo.y = y Then
                             If ObjGo.x = x Then
-                                boxy = True
+                                hit = True
                             Else
                                 If ((ObjGo.x) < x) Then
                                     If (((ObjGo.x) + (ObjGo.widthz)) > x) Then
-                                        boxy = True
+                                        hit = True
                                     End If
                                 End If
                             End If
                         End If
                         If ObjGo.x = x Then
                             If ObjGo.y = y Then
-                                boxy = True
+                                hit = True
                             Else
                                 If ((ObjGo.y) < y) Then
                                     If (((ObjGo.y) + (ObjGo.heightz)) > y) Then
-                                        boxy = True
+                                        hit = True
                                     End If
                                 End If
                             End If
                         End If
                     End If
                 Next
-            Loop Until (ComputerCheckCordinates(x, y, 6) = True) And (boxy = True)
+            Loop Until (ComputerCheckCordinates(x, y, 6) = True) And (hit = True)
         Else
             ' Any unmarked cell will do, so at least one of the 100 cells must still be free of
             ' marks.
@@ -587,7 +587,7 @@ Public Class Form1
             Loop Until ComputerCheckCordinates(x, y, 6) = True
         End If
 
-        TakeHit(x, y, ss)
+        TakeHit(x, y, attack_type)
         ' Income is paid once per computer turn, so every player action that ends in ComputersTurn
         ' also earns gold.
         gold = gold + gold_increase
@@ -667,50 +667,50 @@ Public Class Form1
         If PlacingObject = 1 Then
             If ((s.type > 0) And (s.type < 6)) Then
 
-                Dim _allow_ As Boolean = True
-                Dim goo
-                Dim _markx As Boolean
-                Dim _marky As Boolean
+                Dim allow As Boolean = True
+                Dim other
+                Dim clearX As Boolean
+                Dim clearY As Boolean
 
                 ' Every object on the defend grid is tested, torpedo marks included, so a bought
                 ' ship cannot be placed over a cell the computer has already fired at.
-                For Each goo In ObjCollectionDefend
-                    _markx = False
-                    _marky = False
+                For Each other In ObjCollectionDefend
+                    clearX = False
+                    clearY = False
 
                     ' Two shapes are clear of each other when they are apart on x or apart on y.
-                    ' Equal x leaves _markx False, so shapes starting in the same column count as
-                    ' touching on x. Example: goo at x=2 with widthz 3 spans 2..4, and s at x=5 is
+                    ' Equal x leaves clearX False, so shapes starting in the same column count as
+                    ' touching on x. Example: other at x=2 with widthz 3 spans 2..4, and s at x=5 is
                     ' clear because 4 < 5.
-                    If goo.x < s.x Then
-                        If ((goo.x + goo.widthz) - 1) < s.x Then
-                            _markx = True
+                    If other.x < s.x Then
+                        If ((other.x + other.widthz) - 1) < s.x Then
+                            clearX = True
                         End If
-                    ElseIf goo.x > s.x Then
-                        If ((s.x + s.widthz) - 1) < goo.x Then
-                            _markx = True
-                        End If
-                    End If
-
-
-                    If goo.y < s.y Then
-                        If ((goo.y + goo.heightz) - 1) < s.y Then
-                            _marky = True
-                        End If
-                    ElseIf goo.y > s.y Then
-                        If ((s.y + s.heightz) - 1) < goo.y Then
-                            _marky = True
+                    ElseIf other.x > s.x Then
+                        If ((s.x + s.widthz) - 1) < other.x Then
+                            clearX = True
                         End If
                     End If
 
 
-                    If (_markx = False And _marky = False) Then
-                        _allow_ = False
+                    If other.y < s.y Then
+                        If ((other.y + other.heightz) - 1) < s.y Then
+                            clearY = True
+                        End If
+                    ElseIf other.y > s.y Then
+                        If ((s.y + s.heightz) - 1) < other.y Then
+                            clearY = True
+                        End If
+                    End If
+
+
+                    If (clearX = False And clearY = False) Then
+                        allow = False
                     End If
                 Next
 
                 'This is if it is allowed
-                If _allow_ = True Then
+                If allow = True Then
                     Select Case s.type
                         Case 1
                             bCarW.Visible = False

@@ -2,14 +2,14 @@ Partial Public Class Obj : Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Position and size are in grid cells; the drawing subclasses multiply by 30 to get pixels.
     ''' </summary>
-    Private mvarx_pos, mvary_pos, mvarwidth, mvarheight, myvartype As Int32
+    Private mvarx_pos, mvary_pos, mvarwidth, mvarheight, mvartype As Int32
     Protected colour As Color
     Public Sub New(ByVal xx As Int32, ByVal yy As Int32, ByVal wid As Int32, ByVal hgt As Int32, ByVal col As System.Drawing.Color, ByVal t As Int32)
         mvarx_pos = xx
         mvary_pos = yy
         mvarwidth = wid
         mvarheight = hgt
-        myvartype = t
+        mvartype = t
         colour = col
         InitializeComponent()
     End Sub
@@ -24,10 +24,10 @@ Partial Public Class Obj : Inherits System.Windows.Forms.Form
 
     Public Property type()
         Get
-            type = myvartype
+            type = mvartype
         End Get
         Set(ByVal Value)
-            myvartype = Value
+            mvartype = Value
         End Set
     End Property
 
