@@ -24,11 +24,10 @@ Public Class Form1
     Private CarCount As Integer = 0
 
     ''' <summary>
-    ''' Shared loop variables for the For Each loops below. A method looping over one of them must
-    ''' not call another that loops over the same one.
+    ''' Shared loop variable for the For Each loops below. A method looping over it must not call
+    ''' another that loops over it too.
     ''' </summary>
     Private ObjGo
-    Private ObjGo2
 
     ''' <summary>
     ''' Counts the player's ships on the grid: five placed starts the game, and 0 loses it.
@@ -108,11 +107,11 @@ Public Class Form1
 
     Private Sub pnlAttack_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlAttack.MouseDown
         If PlacingObject = 2 Then
-            If CheckCordinates(CInt(s.x), CInt(s.y), CInt(s.type)) = True Then
+            If CheckCordinates(s.x, s.y, s.type) = True Then
 
                 ' Cost is taken before firing, and only after the target passes CheckCordinates,
                 ' so a refused or repeated shot costs nothing. The plain torpedo (type 6) is free.
-                Select Case CInt(s.type)
+                Select Case s.type
                     Case 7
                         If gold < 40 Then
                             txtBoxMessage.Text = "Not enough gold"
@@ -133,7 +132,7 @@ Public Class Form1
 
                 Dim HitYet As Boolean = False
                 'Attacks the computer and then draws a mark
-                If ComputerTakeHit(CInt(s.x), CInt(s.y), CInt(s.type)) = True Then
+                If ComputerTakeHit(s.x, s.y, s.type) = True Then
                     HitYet = True
                     s.color = Color.Red
                 End If
@@ -141,7 +140,7 @@ Public Class Form1
                 ' The scan runs only on a miss, since a hit is already shown red. It reports that
                 ' a ship is near but not which cell holds it.
                 If ((s.type = 7) And (HitYet = False)) Then
-                    If scanarea(CInt(s.x), CInt(s.y)) Then
+                    If scanarea(s.x, s.y) Then
                         txtBoxMessage.Text = "Smart torpedo detected ship"
                         s.color = Color.LimeGreen
                     End If
